@@ -1,0 +1,85 @@
+''' <summary>
+''' Starts the program once, as its entry point does, and drives its Form1 on the UI thread the way
+''' a user would: menu clicks, message boxes and dialogs answered.
+''' </summary>
+Public Module App
+    Private started As Form1
+
+    ''' <summary>The Form1 default instance that the program's own Main runs.</summary>
+    Public ReadOnly Property Editor As Form1
+        Get
+            If started Is Nothing Then
+                Dim ui As New Threading.Thread(Sub() GetType(Form1).Assembly.EntryPoint.Invoke(Nothing, Nothing))
+                ui.SetApartmentState(Threading.ApartmentState.STA)
+                ui.IsBackground = True
+                ui.Start()
+                started = WaitFor(Function() Application.OpenForms.OfType(Of Form1).FirstOrDefault(Function(f) f.Visible))
+            End If
+            Return started
+        End Get
+    End Property
+
+    Public Function UI(Of T)(f As Func(Of T)) As T
+        Return Editor.Invoke(f)
+    End Function
+
+    Public Sub UI(a As Action)
+        Editor.Invoke(a)
+    End Sub
+
+    ''' <summary>Clicks a menu item without waiting, as it may open a modal box.</summary>
+    Public Sub Click(item As MenuItem)
+        Editor.BeginInvoke(New Action(AddressOf item.PerformClick))
+    End Sub
+
+    ''' <summary>Puts the script in the editor and clicks Compile and run.</summary>
+    Public Sub Run(script As String)
+        UI(Sub() Editor.RichTextBox1.Text = script)
+        Click(Editor.MenuItem2)
+    End Sub
+
+    Public Sub WaitForRun()
+        WaitFor(Function() UI(Function() Not Editor.Timer1.Enabled AndAlso Not Editor.ProgressBar1.Visible))
+    End Sub
+
+    ''' <summary>Waits for the next message box, presses its button and returns "icon|title|text".</summary>
+    Public Function Answer(Optional button As DialogResult = DialogResult.OK) As String
+        Return WaitFor(Function() UI(Function()
+                                         Dim box = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso f.GetType().Name = "MessageBoxForm")
+                                         If box Is Nothing Then Return Nothing
+                                         Dim pressed = DirectCast(Field(box, "buttons"), Button()).FirstOrDefault(Function(b) b IsNot Nothing AndAlso b.Text.Replace("&", "") = button.ToString())
+                                         If pressed Is Nothing Then Return Nothing
+                                         pressed.PerformClick()
+                                         Return Field(box, "alert_type").ToString() & "|" & box.Text & "|" & Field(box, "msgbox_text")
+                                     End Function))
+    End Function
+
+    ''' <summary>Types a path into an open file dialog and presses its Open or Save button.</summary>
+    Public Sub Choose(dialog As FileDialog, path As String)
+        WaitFor(Function() UI(Function() Field(dialog, "form").Visible))
+        UI(Sub()
+               Field(dialog, "fileNameComboBox").Text = path
+               Field(dialog, "openSaveButton").PerformClick()
+           End Sub)
+    End Sub
+
+    ''' <summary>Reads a private field of Mono's dialogs, as a user reads the screen.</summary>
+    Public Function Field(o As Object, name As String) As Object
+        Dim type = o.GetType()
+        Do While type.GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) Is Nothing
+            type = type.BaseType
+        Loop
+        Return type.GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(o)
+    End Function
+
+    ''' <summary>Polls until f gives something other than Nothing or False.</summary>
+    Public Function WaitFor(f As Func(Of Object), Optional seconds As Integer = 20) As Object
+        Dim deadline = Date.Now.AddSeconds(seconds)
+        Do
+            Dim result = f()
+            If result IsNot Nothing AndAlso Not result.Equals(False) Then Return result
+            If Date.Now > deadline Then Throw New TimeoutException()
+            Threading.Thread.Sleep(50)
+        Loop
+    End Function
+End Module
