@@ -42,25 +42,33 @@ Public Module App
         WaitFor(Function() UI(Function() Not Editor.Timer1.Enabled AndAlso Not Editor.ProgressBar1.Visible))
     End Sub
 
-    ''' <summary>Waits for the next message box, presses its button and returns "icon|title|text".</summary>
+    ''' <summary>
+    ''' Waits for the next message box, presses its button, waits until it is gone and returns
+    ''' "icon|title|text".
+    ''' </summary>
     Public Function Answer(Optional button As DialogResult = DialogResult.OK) As String
-        Return WaitFor(Function() UI(Function()
-                                         Dim box = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso f.GetType().Name = "MessageBoxForm")
-                                         If box Is Nothing Then Return Nothing
-                                         Dim pressed = DirectCast(Field(box, "buttons"), Button()).FirstOrDefault(Function(b) b IsNot Nothing AndAlso b.Text.Replace("&", "") = button.ToString())
-                                         If pressed Is Nothing Then Return Nothing
-                                         pressed.PerformClick()
-                                         Return Field(box, "alert_type").ToString() & "|" & box.Text & "|" & Field(box, "msgbox_text")
-                                     End Function))
+        Dim box As Form = Nothing, said As String = Nothing
+        WaitFor(Function() UI(Function()
+                                  box = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso f.GetType().Name = "MessageBoxForm")
+                                  If box Is Nothing Then Return False
+                                  Dim pressed = DirectCast(Field(box, "buttons"), Button()).FirstOrDefault(Function(b) b IsNot Nothing AndAlso b.Text.Replace("&", "") = button.ToString())
+                                  If pressed Is Nothing Then Return False
+                                  said = Field(box, "alert_type").ToString() & "|" & box.Text & "|" & Field(box, "msgbox_text")
+                                  pressed.PerformClick()
+                                  Return True
+                              End Function))
+        WaitFor(Function() UI(Function() Not box.Visible))
+        Return said
     End Function
 
-    ''' <summary>Types a path into an open file dialog and presses its Open or Save button.</summary>
+    ''' <summary>Types a path into an open file dialog, presses Open or Save and waits until it is gone.</summary>
     Public Sub Choose(dialog As FileDialog, path As String)
         WaitFor(Function() UI(Function() Field(dialog, "form").Visible))
         UI(Sub()
                Field(dialog, "fileNameComboBox").Text = path
                Field(dialog, "openSaveButton").PerformClick()
            End Sub)
+        WaitFor(Function() UI(Function() Not Field(dialog, "form").Visible))
     End Sub
 
     ''' <summary>Reads a private field of Mono's dialogs, as a user reads the screen.</summary>

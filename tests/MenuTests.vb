@@ -1,0 +1,57 @@
+Public Class MenuTests
+    Private Function Form2Shown() As Boolean
+        Return UI(Function() Application.OpenForms.OfType(Of Form2).Any(Function(f) f.Visible))
+    End Function
+
+    <Fact>
+    Public Sub StartANewProgramAsksClearsOnYesAndForm2ClosesByItself()
+        UI(Sub() Editor.RichTextBox1.Text = "Comment|Keep;")
+        Click(Editor.MenuItem17)
+        Answer(DialogResult.No)
+        Assert.Equal("Comment|Keep;", UI(Function() Editor.RichTextBox1.Text))
+        Assert.False(Form2Shown())
+
+        Click(Editor.MenuItem17)
+        Answer(DialogResult.Yes)
+        Assert.Equal("", UI(Function() Editor.RichTextBox1.Text))
+        WaitFor(Function() Form2Shown())
+        Dim shown = Date.Now
+        WaitFor(Function() Not Form2Shown())
+        Assert.InRange((Date.Now - shown).TotalSeconds, 4, 7)
+    End Sub
+
+    <Fact>
+    Public Sub SaveWritesTheEditorsTextAndOpenReadsOnlyVinciFiles()
+        Dim saved = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".vinci")
+        UI(Sub() Editor.RichTextBox1.Text = "Comment|Saved;")
+        Click(Editor.MenuItem18)
+        Choose(Editor.SaveFileDialog1, saved)
+        Assert.Equal("Comment|Saved;", File.ReadAllText(saved))
+
+        UI(Sub() Editor.RichTextBox1.Text = "")
+        Click(Editor.MenuItem19)
+        Choose(Editor.OpenFileDialog1, saved)
+        Assert.Equal("Comment|Saved;", UI(Function() Editor.RichTextBox1.Text))
+
+        Dim other = Path.ChangeExtension(saved, ".txt")
+        File.WriteAllText(other, "Comment|Other;")
+        Click(Editor.MenuItem19)
+        Choose(Editor.OpenFileDialog1, other)
+        Assert.Equal("Error|VinciLanguageCompiler|This is not a valid file.", Answer())
+        Assert.Equal("Comment|Saved;", UI(Function() Editor.RichTextBox1.Text))
+    End Sub
+
+    <Fact>
+    Public Sub SelectFontGivesTheEditorTheChosenFont()
+        Click(Editor.MenuItem16)
+        WaitFor(Function() UI(Function() Field(Editor.FontDialog1, "form").Visible))
+        Dim chosen = UI(Function()
+                            Dim fonts = Field(Editor.FontDialog1, "fontListBox")
+                            fonts.SelectedIndex = fonts.Items.Count - 1
+                            Field(Editor.FontDialog1, "okButton").PerformClick()
+                            Return fonts.SelectedItem.ToString()
+                        End Function)
+        Assert.NotEqual("Consolas", chosen)
+        Assert.Equal(chosen, UI(Function() Editor.RichTextBox1.Font.Name))
+    End Sub
+End Class
