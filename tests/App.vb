@@ -3,17 +3,22 @@
 ''' a user would: menu clicks, message boxes and dialogs answered.
 ''' </summary>
 Public Module App
-    Private started As Form1
+    Private started As Form1, mainLoopDepth As Integer
 
     ''' <summary>The Form1 default instance that the program's own Main runs.</summary>
     Public ReadOnly Property Editor As Form1
         Get
             If started Is Nothing Then
-                Dim ui As New Threading.Thread(Sub() GetType(Form1).Assembly.EntryPoint.Invoke(Nothing, Nothing))
-                ui.SetApartmentState(Threading.ApartmentState.STA)
-                ui.IsBackground = True
-                ui.Start()
-                started = WaitFor(Function() Application.OpenForms.OfType(Of Form1).FirstOrDefault(Function(f) f.Visible))
+                ' Only the UI thread touches the forms: it takes Form1 once its main loop is idle.
+                Dim uiThread As New Threading.Thread(Sub()
+                                                   AddHandler Application.Idle, Sub() started = Application.OpenForms.OfType(Of Form1).FirstOrDefault()
+                                                   GetType(Form1).Assembly.EntryPoint.Invoke(Nothing, Nothing)
+                                               End Sub)
+                uiThread.SetApartmentState(Threading.ApartmentState.STA)
+                uiThread.IsBackground = True
+                uiThread.Start()
+                WaitFor(Function() started)
+                mainLoopDepth = UI(Function() New Diagnostics.StackTrace().FrameCount)
             End If
             Return started
         End Get
@@ -40,6 +45,11 @@ Public Module App
 
     Public Sub WaitForRun()
         WaitFor(Function() UI(Function() Not Editor.Timer1.Enabled AndAlso Not Editor.ProgressBar1.Visible))
+    End Sub
+
+    ''' <summary>Waits until the UI thread is back in its main loop, out of every modal box.</summary>
+    Public Sub WaitForIdle()
+        WaitFor(Function() UI(Function() New Diagnostics.StackTrace().FrameCount <= mainLoopDepth))
     End Sub
 
     ''' <summary>

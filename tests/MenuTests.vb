@@ -8,13 +8,14 @@ Public Class MenuTests
         UI(Sub() Editor.RichTextBox1.Text = "Comment|Keep;")
         Click(Editor.MenuItem17)
         Answer(DialogResult.No)
+        WaitForIdle()
         Assert.Equal("Comment|Keep;", UI(Function() Editor.RichTextBox1.Text))
         Assert.False(Form2Shown())
 
         Click(Editor.MenuItem17)
-        Answer(DialogResult.Yes)
-        Assert.Equal("", UI(Function() Editor.RichTextBox1.Text))
+        Assert.EndsWith("its code will be lost.", Answer(DialogResult.Yes))
         WaitFor(Function() Form2Shown())
+        Assert.Equal("", UI(Function() Editor.RichTextBox1.Text))
         Dim shown = Date.Now
         WaitFor(Function() Not Form2Shown())
         Assert.InRange((Date.Now - shown).TotalSeconds, 4, 7)
@@ -26,11 +27,13 @@ Public Class MenuTests
         UI(Sub() Editor.RichTextBox1.Text = "Comment|Saved;")
         Click(Editor.MenuItem18)
         Choose(Editor.SaveFileDialog1, saved)
+        WaitForIdle()
         Assert.Equal("Comment|Saved;", File.ReadAllText(saved))
 
         UI(Sub() Editor.RichTextBox1.Text = "")
         Click(Editor.MenuItem19)
         Choose(Editor.OpenFileDialog1, saved)
+        WaitForIdle()
         Assert.Equal("Comment|Saved;", UI(Function() Editor.RichTextBox1.Text))
 
         Dim other = Path.ChangeExtension(saved, ".txt")
@@ -43,6 +46,7 @@ Public Class MenuTests
 
     <Fact>
     Public Sub SelectFontGivesTheEditorTheChosenFont()
+        Dim before = UI(Function() Editor.RichTextBox1.Font.Name)
         Click(Editor.MenuItem16)
         WaitFor(Function() UI(Function() Field(Editor.FontDialog1, "form").Visible))
         Dim chosen = UI(Function()
@@ -51,7 +55,8 @@ Public Class MenuTests
                             Field(Editor.FontDialog1, "okButton").PerformClick()
                             Return fonts.SelectedItem.ToString()
                         End Function)
-        Assert.NotEqual("Consolas", chosen)
+        WaitForIdle()
+        Assert.NotEqual(before, chosen)
         Assert.Equal(chosen, UI(Function() Editor.RichTextBox1.Font.Name))
     End Sub
 End Class
