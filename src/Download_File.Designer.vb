@@ -43,7 +43,7 @@ Partial Class Download_File
         Me.MinimizeBox = False
         Me.Name = "Download_File"
         Me.ShowInTaskbar = False
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Downloading file..."
         Me.ResumeLayout(False)
 
