@@ -50,13 +50,12 @@ Public Class MenuTests
         Click(Editor.MenuItem16)
         WaitFor(Function() UI(Function() Field(Editor.FontDialog1, "form").Visible))
         Dim chosen = UI(Function()
-                            Dim fonts = Field(Editor.FontDialog1, "fontListBox")
-                            fonts.SelectedIndex = fonts.Items.Count - 1
+                            Dim fonts As ListBox = Field(Editor.FontDialog1, "fontListBox")
+                            fonts.SelectedItem = fonts.Items.Cast(Of Object).Last(Function(name) name.ToString() <> before)
                             Field(Editor.FontDialog1, "okButton").PerformClick()
                             Return fonts.SelectedItem.ToString()
                         End Function)
         WaitForIdle()
-        Assert.NotEqual(before, chosen)
         Assert.Equal(chosen, UI(Function() Editor.RichTextBox1.Font.Name))
     End Sub
 End Class
