@@ -10,10 +10,10 @@ Public Class CompileAndRunTests
         For i = 1 To 11
             said.Add(Answer())
         Next
-        Assert.Equal({"Information|VinciLanguageCompiler|Program 'Demo' started.", "Error|T1|Bad", "Information|T2|Note",
-                      "Warning|T3|Careful", "Default|T4|Plain", "Information|VinciLanguageCompiler|Comment: Hello", "Information|VinciLanguageCompiler|Result: 5",
-                      "Information|VinciLanguageCompiler|Result: -3", "Information|VinciLanguageCompiler|Result: 10", "Information|VinciLanguageCompiler|Result: 3.5",
-                      "Information|VinciLanguageCompiler|Program 'Demo' ended."}, said)
+        Dim told = "Information|VinciLanguageCompiler|"
+        Assert.Equal({told & "Program 'Demo' started.", "Error|T1|Bad", "Information|T2|Note", "Warning|T3|Careful",
+                      "Default|T4|Plain", told & "Comment: Hello", told & "Result: 5", told & "Result: -3",
+                      told & "Result: 10", told & "Result: 3.5", told & "Program 'Demo' ended."}, said)
         WaitForRun()
         Assert.False(UI(Function() Editor.RichTextBox1.ReadOnly))
         Assert.False(UI(Function() Editor.PictureBox1.Visible))
