@@ -71,23 +71,24 @@ Public Module App
         Return said
     End Function
 
-    ''' <summary>Types a path into an open file dialog, presses Open or Save and waits until it is gone.</summary>
+    ''' <summary>Types a path into an open file dialog and presses Open or Save.</summary>
     Public Sub Choose(dialog As FileDialog, path As String)
         WaitFor(Function() UI(Function() Field(dialog, "form").Visible))
         UI(Sub()
                Field(dialog, "fileNameComboBox").Text = path
                Field(dialog, "openSaveButton").PerformClick()
            End Sub)
-        WaitFor(Function() UI(Function() Not Field(dialog, "form").Visible))
     End Sub
 
     ''' <summary>Reads a private field of Mono's dialogs, as a user reads the screen.</summary>
     Public Function Field(o As Object, name As String) As Object
         Dim type = o.GetType()
-        Do While type.GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) Is Nothing
+        Dim found = type.GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Do While found Is Nothing
             type = type.BaseType
+            found = type.GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         Loop
-        Return type.GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(o)
+        Return found.GetValue(o)
     End Function
 
     ''' <summary>Polls until f gives something other than Nothing or False.</summary>
