@@ -61,113 +61,120 @@ Public Class Form1
                 For i = 0 To collection.Count - 1
                     Dim currentline As String = collection(i)
 
-                    ' The semicolon stays on the last field, so only the final argument of each
-                    ' command gets Replace(";", ""). For example, "Add|2|3;" splits into "Add",
-                    ' "2", "3;".
-                    Dim actualcommand() As String = Split(currentline, "|")
+                    Try
+                        ' The semicolon stays on the last field, so only the final argument of each
+                        ' command gets Replace(";", ""). For example, "Add|2|3;" splits into "Add",
+                        ' "2", "3;".
+                        Dim actualcommand() As String = Split(currentline, "|")
 
-                    If currentline.EndsWith(";") Then
-                        ' Commands match only the exact capitalised or all-lowercase spelling,
-                        ' such as "Write" or "write".
-                        If actualcommand(0) = "Write" Or actualcommand(0) = "write" Then
-                            ' The type is the third field and is never last, so it is compared
-                            ' without stripping; the title in the fourth field carries the
-                            ' semicolon.
-                            If actualcommand(2) = "Error" Or actualcommand(2) = "error" Then
-                                MsgBox(actualcommand(1), MsgBoxStyle.Critical, actualcommand(3).Replace(";", ""))
-                            ElseIf actualcommand(2) = "Information" Or actualcommand(2) = "information" Then
-                                MsgBox(actualcommand(1), MsgBoxStyle.Information, actualcommand(3).Replace(";", ""))
-                            ElseIf actualcommand(2) = "Warning" Or actualcommand(2) = "warning" Then
-                                MsgBox(actualcommand(1), MsgBoxStyle.Exclamation, actualcommand(3).Replace(";", ""))
-                            ElseIf actualcommand(2) = "None" Or actualcommand(2) = "none" Then
-                                MsgBox(actualcommand(1), MsgBoxStyle.OkOnly, actualcommand(3).Replace(";", ""))
+                        If currentline.EndsWith(";") Then
+                            ' Commands match only the exact capitalised or all-lowercase spelling,
+                            ' such as "Write" or "write".
+                            If actualcommand(0) = "Write" Or actualcommand(0) = "write" Then
+                                ' The type is the third field and is never last, so it is compared
+                                ' without stripping; the title in the fourth field carries the
+                                ' semicolon.
+                                If actualcommand(2) = "Error" Or actualcommand(2) = "error" Then
+                                    MsgBox(actualcommand(1), MsgBoxStyle.Critical, actualcommand(3).Replace(";", ""))
+                                ElseIf actualcommand(2) = "Information" Or actualcommand(2) = "information" Then
+                                    MsgBox(actualcommand(1), MsgBoxStyle.Information, actualcommand(3).Replace(";", ""))
+                                ElseIf actualcommand(2) = "Warning" Or actualcommand(2) = "warning" Then
+                                    MsgBox(actualcommand(1), MsgBoxStyle.Exclamation, actualcommand(3).Replace(";", ""))
+                                ElseIf actualcommand(2) = "None" Or actualcommand(2) = "none" Then
+                                    MsgBox(actualcommand(1), MsgBoxStyle.OkOnly, actualcommand(3).Replace(";", ""))
+                                Else
+                                    MsgBox("Unknown message type: " & actualcommand(2) & ".", MsgBoxStyle.Critical)
+
+                                    programended = True
+                                End If
+                            ElseIf actualcommand(0) = "Start" Or actualcommand(0) = "start" Then
+                                If actualcommand(1) = "Program" Or actualcommand(1) = "program" Then
+                                    programname = actualcommand(2).Replace(";", "")
+
+                                    MsgBox("Program '" & programname & "' started.", MsgBoxStyle.Information)
+                                End If
+                            ElseIf actualcommand(0) = "End" Or actualcommand(0) = "end" Then
+                                ' End has no further field, so the semicolon is still attached here
+                                ' and the comparison includes it.
+                                If actualcommand(1) = "Program;" Or actualcommand(1) = "program;" Then
+                                    programended = True
+
+                                    MsgBox("Program '" & programname & "' ended.", MsgBoxStyle.Information)
+                                End If
+                            ElseIf actualcommand(0) = "Comment" Or actualcommand(0) = "comment" Then
+                                If Not actualcommand(1) = "" Then
+                                    MsgBox("Comment: " & actualcommand(1).Replace(";", ""), MsgBoxStyle.Information)
+                                End If
+                            ElseIf actualcommand(0) = "Add" Or actualcommand(0) = "add" Then
+                                If Not actualcommand(1) = "" And Not actualcommand(2) = "" Then
+                                    Dim firstnumber As Double = actualcommand(1)
+
+                                    Dim secondnumber As Double = actualcommand(2).Replace(";", "")
+
+                                    ' + binds tighter than &, so the numbers are summed before the
+                                    ' text is joined. "Add|2|3;" shows "Result: 5".
+                                    MsgBox("Result: " & firstnumber + secondnumber, MsgBoxStyle.Information)
+                                End If
+                            ElseIf actualcommand(0) = "Subtract" Or actualcommand(0) = "subtract" Then
+                                If Not actualcommand(1) = "" And Not actualcommand(2) = "" Then
+                                    MsgBox("Result: " & CDbl(actualcommand(1)) - CDbl(actualcommand(2).Replace(";", "")), MsgBoxStyle.Information)
+                                End If
+                            ElseIf actualcommand(0) = "Multiply" Or actualcommand(0) = "multiply" Then
+                                If Not actualcommand(1) = "" And Not actualcommand(2) = "" Then
+                                    MsgBox("Result: " & CDbl(actualcommand(1)) * CDbl(actualcommand(2).Replace(";", "")), MsgBoxStyle.Information)
+                                End If
+                            ElseIf actualcommand(0) = "Divide" Or actualcommand(0) = "divide" Then
+                                If Not actualcommand(1) = "" And Not actualcommand(2) = "" Then
+                                    ' Double division by zero does not throw. "Divide|1|0;" yields
+                                    ' positive infinity.
+                                    MsgBox("Result: " & CDbl(actualcommand(1)) / CDbl(actualcommand(2).Replace(";", "")), MsgBoxStyle.Information)
+                                End If
+                            ElseIf actualcommand(0) = "Run" Or actualcommand(0) = "run" Then
+                                If Not actualcommand(1) = "" Then
+                                    ' Wait is False, so the script carries on as soon as the process
+                                    ' starts.
+                                    Shell(actualcommand(1).Replace(";", ""), AppWinStyle.NormalFocus, False, -1)
+                                End If
+                            ElseIf actualcommand(0) = "RunAndWait" Or actualcommand(0) = "runandwait" Then
+                                If Not actualcommand(1) = "" Then
+                                    ' Wait is True with a timeout of -1, so this tick blocks the UI
+                                    ' thread until the launched program exits.
+                                    Shell(actualcommand(1).Replace(";", ""), AppWinStyle.NormalFocus, True, -1)
+                                End If
+                            ElseIf actualcommand(0) = "PlayAudioFile" Or actualcommand(0) = "playaudiofile" Then
+                                If Not actualcommand(1) = "" Then
+                                    ' Background mode returns at once while the sound keeps playing.
+                                    My.Computer.Audio.Play(actualcommand(1).Replace(";", ""), AudioPlayMode.Background)
+                                End If
+                            ElseIf actualcommand(0) = "DownloadFile" Or actualcommand(0) = "downloadfile" Then
+                                If Not actualcommand(1) = "" And Not actualcommand(2) = "" Then
+                                    ' Both public fields are set before the modal dialog opens.
+                                    ' ShowDialog does not return until it closes, so later lines wait
+                                    ' for it.
+                                    fileURL = actualcommand(1)
+
+                                    filetodownload = actualcommand(2).Replace(";", "")
+
+                                    Download_File.ShowDialog()
+                                End If
                             Else
-                                MsgBox("Unknown message type: " & actualcommand(2) & ".", MsgBoxStyle.Critical)
+                                MsgBox("Unknown string of code: " & actualcommand(0).Replace(";", "") & ".", MsgBoxStyle.Critical)
 
                                 programended = True
-                            End If
-                        ElseIf actualcommand(0) = "Start" Or actualcommand(0) = "start" Then
-                            If actualcommand(1) = "Program" Or actualcommand(1) = "program" Then
-                                programname = actualcommand(2).Replace(";", "")
-
-                                MsgBox("Program '" & programname & "' started.", MsgBoxStyle.Information)
-                            End If
-                        ElseIf actualcommand(0) = "End" Or actualcommand(0) = "end" Then
-                            ' End has no further field, so the semicolon is still attached here
-                            ' and the comparison includes it.
-                            If actualcommand(1) = "Program;" Or actualcommand(1) = "program;" Then
-                                programended = True
-
-                                MsgBox("Program '" & programname & "' ended.", MsgBoxStyle.Information)
-                            End If
-                        ElseIf actualcommand(0) = "Comment" Or actualcommand(0) = "comment" Then
-                            If Not actualcommand(1) = "" Then
-                                MsgBox("Comment: " & actualcommand(1).Replace(";", ""), MsgBoxStyle.Information)
-                            End If
-                        ElseIf actualcommand(0) = "Add" Or actualcommand(0) = "add" Then
-                            If Not actualcommand(1) = "" And Not actualcommand(2) = "" Then
-                                ' Add converts to Integer, while the other arithmetic commands use
-                                ' CDbl.
-                                Dim firstnumber As Integer = actualcommand(1)
-
-                                Dim secondnumber As Integer = actualcommand(2).Replace(";", "")
-
-                                ' + binds tighter than &, so the numbers are summed before the
-                                ' text is joined. "Add|2|3;" shows "Result: 5".
-                                MsgBox("Result: " & firstnumber + secondnumber, MsgBoxStyle.Information)
-                            End If
-                        ElseIf actualcommand(0) = "Subtract" Or actualcommand(0) = "subtract" Then
-                            If Not actualcommand(1) = "" And Not actualcommand(2) = "" Then
-                                MsgBox("Result: " & CDbl(actualcommand(1)) - CDbl(actualcommand(2).Replace(";", "")), MsgBoxStyle.Information)
-                            End If
-                        ElseIf actualcommand(0) = "Multiply" Or actualcommand(0) = "multiply" Then
-                            If Not actualcommand(1) = "" And Not actualcommand(2) = "" Then
-                                MsgBox("Result: " & CDbl(actualcommand(1)) * CDbl(actualcommand(2).Replace(";", "")), MsgBoxStyle.Information)
-                            End If
-                        ElseIf actualcommand(0) = "Divide" Or actualcommand(0) = "divide" Then
-                            If Not actualcommand(1) = "" And Not actualcommand(2) = "" Then
-                                ' Double division by zero does not throw. "Divide|1|0;" yields
-                                ' positive infinity.
-                                MsgBox("Result: " & CDbl(actualcommand(1)) / CDbl(actualcommand(2).Replace(";", "")), MsgBoxStyle.Information)
-                            End If
-                        ElseIf actualcommand(0) = "Run" Or actualcommand(0) = "run" Then
-                            If Not actualcommand(1) = "" Then
-                                ' Wait is False, so the script carries on as soon as the process
-                                ' starts.
-                                Shell(actualcommand(1).Replace(";", ""), AppWinStyle.NormalFocus, False, -1)
-                            End If
-                        ElseIf actualcommand(0) = "RunAndWait" Or actualcommand(0) = "runandwait" Then
-                            If Not actualcommand(1) = "" Then
-                                ' Wait is True with a timeout of -1, so this tick blocks the UI
-                                ' thread until the launched program exits.
-                                Shell(actualcommand(1).Replace(";", ""), AppWinStyle.NormalFocus, True, -1)
-                            End If
-                        ElseIf actualcommand(0) = "PlayAudioFile" Or actualcommand(0) = "playaudiofile" Then
-                            If Not actualcommand(1) = "" Then
-                                ' Background mode returns at once while the sound keeps playing.
-                                My.Computer.Audio.Play(actualcommand(1).Replace(";", ""), AudioPlayMode.Background)
-                            End If
-                        ElseIf actualcommand(0) = "DownloadFile" Or actualcommand(0) = "downloadfile" Then
-                            If Not actualcommand(1) = "" And Not actualcommand(2) = "" Then
-                                ' Both public fields are set before the modal dialog opens.
-                                ' ShowDialog does not return until it closes, so later lines wait
-                                ' for it.
-                                fileURL = actualcommand(1)
-
-                                filetodownload = actualcommand(2).Replace(";", "")
-
-                                Download_File.ShowDialog()
                             End If
                         Else
-                            MsgBox("Unknown string of code: " & actualcommand(0).Replace(";", "") & ".", MsgBoxStyle.Critical)
+                            MsgBox("Each string of code must end with a semicolon (;).", MsgBoxStyle.Critical)
 
                             programended = True
                         End If
-                    Else
-                        MsgBox("Each string of code must end with a semicolon (;).", MsgBoxStyle.Critical)
+                    Catch ex As Exception
+                        MsgBox("Error in the string of code '" & currentline & "': " & ex.Message, MsgBoxStyle.Critical)
 
                         programended = True
-                    End If
+                    End Try
+
+                    ' A line that ends the program or fails stops the run.
+                    If programended = True Then Exit For
                 Next
             Else
                 MsgBox("There is no code to compile.", MsgBoxStyle.Critical)
@@ -221,7 +228,7 @@ Public Class Form1
     Private Sub MenuItem17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem17.Click
         If Not RichTextBox1.Text = "" Then
             ' The text is cleared only on Yes. An empty editor skips the prompt entirely.
-            If MsgBox("Are you sure to start a new program? If you do not save your program, its code will be lost.", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question) = MsgBoxResult.Yes Then
+            If MsgBox("Are you sure to start a new program? If you do not save your program, its code will be lost.", MsgBoxStyle.YesNo + MsgBoxStyle.Question) = MsgBoxResult.Yes Then
                 RichTextBox1.Clear()
 
                 Form2.ShowDialog()
