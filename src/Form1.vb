@@ -46,13 +46,11 @@ Public Class Form1
 
         ProgressBar1.Value += 1
 
-        If ProgressBar1.Value = 100 Then
+        If ProgressBar1.Value = ProgressBar1.Maximum Then
             Timer1.Stop()
 
             If Not RichTextBox1.Text = "" Then
                 Dim collection As New List(Of String)
-
-                collection.Clear()
 
                 collection.AddRange(RichTextBox1.Lines)
 
@@ -107,13 +105,9 @@ Public Class Form1
                                 End If
                             ElseIf actualcommand(0) = "Add" Or actualcommand(0) = "add" Then
                                 If Not actualcommand(1) = "" And Not actualcommand(2) = "" Then
-                                    Dim firstnumber As Double = actualcommand(1)
-
-                                    Dim secondnumber As Double = actualcommand(2).Replace(";", "")
-
                                     ' + binds tighter than &, so the numbers are summed before the
                                     ' text is joined. "Add|2|3;" shows "Result: 5".
-                                    MsgBox("Result: " & firstnumber + secondnumber, MsgBoxStyle.Information)
+                                    MsgBox("Result: " & CDbl(actualcommand(1)) + CDbl(actualcommand(2).Replace(";", "")), MsgBoxStyle.Information)
                                 End If
                             ElseIf actualcommand(0) = "Subtract" Or actualcommand(0) = "subtract" Then
                                 If Not actualcommand(1) = "" And Not actualcommand(2) = "" Then
